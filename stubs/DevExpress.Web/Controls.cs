@@ -87,18 +87,20 @@ namespace DevExpress.Web.ASPxMenu
         {
             var menu = new Menu { Orientation = Orientation };
             if (ID != null) menu.ID = ID + "_m";
-            Fill(menu.Items, Items);
+            Fill(menu.Items, Items, ClientSideEvents.ItemClick);
             Controls.Clear();
             Controls.Add(menu);
             base.OnPreRender(e);
         }
-        internal static void Fill(System.Web.UI.WebControls.MenuItemCollection target, MenuItemCollection items)
+        // An item without a link runs the menu's client ItemClick handler with the item (e.item.name).
+        internal static void Fill(System.Web.UI.WebControls.MenuItemCollection target, MenuItemCollection items, string itemClick)
         {
             foreach (var it in items)
             {
                 if (!it.Visible) continue;
-                var m = new System.Web.UI.WebControls.MenuItem(it.Text ?? "", it.Name ?? "", it.Image.Url ?? "", it.NavigateUrl ?? "") { Enabled = it.Enabled, ToolTip = it.ToolTip ?? "" };
-                Fill(m.ChildItems, it.Items);
+                var url = string.IsNullOrEmpty(it.NavigateUrl) && !string.IsNullOrEmpty(itemClick) ? "javascript:(" + itemClick + ")(null,{item:{name:'" + HttpUtility.JavaScriptStringEncode(it.Name ?? "") + "'}});" : it.NavigateUrl ?? "";
+                var m = new System.Web.UI.WebControls.MenuItem(it.Text ?? "", it.Name ?? "", it.Image.Url ?? "", url) { Enabled = it.Enabled, ToolTip = it.ToolTip ?? "" };
+                Fill(m.ChildItems, it.Items, itemClick);
                 target.Add(m);
             }
         }
@@ -319,9 +321,12 @@ namespace DevExpress.Web.ASPxHtmlEditor
 namespace DevExpress.Web.ASPxGridLookup
 {
     // The grid lookup: a drop-down list over its grid's data source (key and text fields); the grid keeps its columns.
+    // The markup's <Columns> are its grid's columns.
+    [ParseChildren(true), PersistChildren(false)]
     public class ASPxGridLookup : DevExpress.Web.ASPxEditors.ASPxComboBox
     {
         public DevExpress.Web.ASPxGridView.ASPxGridView GridView { get; } = new DevExpress.Web.ASPxGridView.ASPxGridView();
+        public DataControlFieldCollection Columns { get { return GridView.Columns; } }
         public bool AutoGenerateColumns { get; set; }
         public string KeyFieldName { get { return DataValueField; } set { DataValueField = value; } }
         public string TextFormatString { get; set; }

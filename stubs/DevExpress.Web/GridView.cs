@@ -19,6 +19,14 @@ namespace DevExpress.Web.ASPxGridView
         public string Name { get; set; }
         public string ToolTip { get; set; }
         public TableItemStyle CellStyle { get { return ItemStyle; } }
+        // A field the row's object lacks shows empty (the edit grid's Nazov column over a person or address).
+        protected override object GetValue(Control controlContainer)
+        {
+            var item = DataBinder.GetDataItem(controlContainer);
+            if (item != null && !string.IsNullOrEmpty(DataField) && DataField != ThisExpression && !DataField.Contains(".")
+                && System.ComponentModel.TypeDescriptor.GetProperties(item).Find(DataField, true) == null) return null;
+            return base.GetValue(controlContainer);
+        }
     }
     public class GridViewDataColumnSettings
     {
@@ -138,7 +146,7 @@ namespace DevExpress.Web.ASPxGridView
         public System.Web.UI.ITemplate PreviewRow { get; set; }
     }
 
-    public class ASPxGridView : GridView
+    public class ASPxGridView : GridView, IPostBackEventHandler
     {
         public ASPxGridView() { AutoGenerateColumns = false; }
         public string ClientInstanceName { get; set; }
@@ -164,14 +172,78 @@ namespace DevExpress.Web.ASPxGridView
         {
             var c = column as GridViewDataColumn; if (c == null) return;
             c.SortOrder = order;
-            if (order != DevExpress.Data.ColumnSortOrder.None) Sort(c.FieldName, order == DevExpress.Data.ColumnSortOrder.Descending ? SortDirection.Descending : SortDirection.Ascending);
+            if (order != DevExpress.Data.ColumnSortOrder.None && IsBoundUsingDataSourceID) Sort(c.FieldName, order == DevExpress.Data.ColumnSortOrder.Descending ? SortDirection.Descending : SortDirection.Ascending);
         }
         public void BeginUpdate() { }
         public void EndUpdate() { }
-        public void StartEdit(int visibleIndex) { IsNewRowEditing = false; EditIndex = visibleIndex - VisibleStartIndex; }
+        // Editing a row shows its edit form at once: a bound grid binds again with the row in edit state.
+        public void StartEdit(int visibleIndex)
+        {
+            IsNewRowEditing = false;
+            int index = visibleIndex - VisibleStartIndex;
+            if (EditIndex == index) return;
+            EditIndex = index;
+            if (bound) DataBind();
+        }
         public void AddNewRow() { IsNewRowEditing = true; }
         public void CancelEdit() { IsNewRowEditing = false; EditIndex = -1; }
-        public Control FindEditFormTemplateControl(string id) { return FindControl(id); }
+        // Saving the edit form: RowValidating, then RowInserting (a new row) or RowUpdating, unless a row error stays.
+        public void UpdateEdit()
+        {
+            var v = new DevExpress.Web.Data.ASPxDataValidationEventArgs { IsNewRow = IsNewRowEditing };
+            OnRowValidating(v);
+            if (!string.IsNullOrEmpty(v.RowError) || v.Errors.Count > 0) return;
+            if (IsNewRowEditing) OnRowInserting(new DevExpress.Web.Data.ASPxDataInsertingEventArgs());
+            else OnRowUpdating(new DevExpress.Web.Data.ASPxDataUpdatingEventArgs());
+        }
+        public Control FindEditFormTemplateControl(string id)
+        {
+            var c = editForm == null ? null : editForm.Controls.Count == 0 ? null : FindIn(editForm, id);
+            return c ?? FindControl(id);
+        }
+        static Control FindIn(Control root, string id)
+        {
+            foreach (Control c in root.Controls) { if (c.ID == id) return c; var f = FindIn(c, id); if (f != null) return f; }
+            return null;
+        }
+        bool bound;
+        GridViewEditFormTemplateContainer editForm;
+        protected override void OnDataBound(EventArgs e) { bound = true; base.OnDataBound(e); }
+        // The row in edit state shows the EditForm template (one cell across the row) in its container "ef".
+        protected override void OnRowCreated(GridViewRowEventArgs e)
+        {
+            var row = e.Row;
+            if (Templates.EditForm != null && row.RowType == DataControlRowType.DataRow && (row.RowState & DataControlRowState.Edit) != 0)
+            {
+                row.Cells.Clear();
+                var cell = new TableCell { ColumnSpan = Math.Max(1, Columns.Count) };
+                editForm = new GridViewEditFormTemplateContainer(this, row.DataItem, row.RowIndex + VisibleStartIndex) { ID = "ef" };
+                Templates.EditForm.InstantiateIn(editForm);
+                cell.Controls.Add(editForm);
+                row.Cells.Add(cell);
+            }
+            base.OnRowCreated(e);
+        }
+        // The client-side calls of the grid post the page back to it: "UPDATEEDIT" saves the edit form,
+        // "CB:<parameters>" is its custom callback (PerformCallback).
+        void IPostBackEventHandler.RaisePostBackEvent(string eventArgument)
+        {
+            if (eventArgument == "UPDATEEDIT") UpdateEdit();
+            else if (eventArgument != null && eventArgument.StartsWith("CB:")) OnCustomCallback(new ASPxGridViewCustomCallbackEventArgs(eventArgument.Substring(3)));
+            else RaisePostBackEvent(eventArgument);
+        }
+        // The client object named ClientInstanceName: its cp… properties and the calls that post back.
+        protected override void Render(HtmlTextWriter writer)
+        {
+            base.Render(writer);
+            if (string.IsNullOrEmpty(ClientInstanceName) || Page == null) return;
+            var js = new System.Text.StringBuilder("<script>window['" + ClientInstanceName + "']={");
+            foreach (var p in JSProperties)
+                js.Append("'" + p.Key + "':" + (p.Value == null ? "null" : p.Value is bool ? ((bool)p.Value ? "true" : "false") : p.Value is string ? "'" + System.Web.HttpUtility.JavaScriptStringEncode((string)p.Value) + "'" : System.Web.HttpUtility.JavaScriptStringEncode(Convert.ToString(p.Value, System.Globalization.CultureInfo.InvariantCulture))) + ",");
+            js.Append("UpdateEdit:function(){" + Page.ClientScript.GetPostBackEventReference(this, "UPDATEEDIT") + ";},");
+            js.Append("PerformCallback:function(a){__doPostBack('" + UniqueID + "','CB:'+(a||''));}};</script>");
+            writer.Write(js.ToString());
+        }
         public Control FindPreviewRowTemplateControl(int visibleIndex, string id) { return FindControl(id); }
         protected override void OnPreRender(EventArgs e) { PageSize = SettingsPager.PageSize; AllowPaging = true; base.OnPreRender(e); }
         public event ASPxGridViewCustomCallbackEventHandler CustomCallback;

@@ -144,6 +144,9 @@ namespace DevExpress.Xpo
         public object Evaluate(CriteriaOperator expression) => new Helpers.ObjectEvaluator(session).Evaluate(this, expression);
         public object Evaluate(string expression) => Evaluate(CriteriaOperator.Parse(expression));
         public object GetMemberValue(string propertyName) => ClassInfo.GetMember(propertyName).GetValue(this);
+        // A member's value by name; "Name!" (the data binding name of a reference) is the referenced object itself.
+        [System.Runtime.CompilerServices.IndexerName("ValueOfMember")]
+        public object this[string memberName] { get { var m = ClassInfo.GetMember((memberName ?? "").TrimEnd('!')); return m == null ? null : m.GetValue(this); } set { SetMemberValue(memberName.TrimEnd('!'), value); } }
         public void SetMemberValue(string propertyName, object newValue) { ClassInfo.GetMember(propertyName).SetValue(this, newValue); }
         internal object GetServiceValue(string name) { store.TryGetValue(name, out var v); return v; }
         internal void SetServiceValue(string name, object v) { store[name] = v; }
