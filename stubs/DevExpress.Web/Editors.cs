@@ -105,6 +105,8 @@ namespace DevExpress.Web.ASPxEditors
         public bool ClientEnabled { get { return Enabled; } set { Enabled = value; } }
         public virtual object Value { get { return Checked; } set { Checked = value != null && !(value is DBNull) && Convert.ToBoolean(value); } }
     }
+    // Its inner tags are properties (no default Items: the list's own Items is hidden by the combo box's).
+    [System.Web.UI.ParseChildren(true), System.Web.UI.PersistChildren(false)]
     public class ASPxComboBox : DropDownList
     {
         public ValidationSettings ValidationSettings { get; } = new ValidationSettings();
