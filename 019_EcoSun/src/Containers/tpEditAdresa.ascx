@@ -10,4 +10,4 @@
   <es:bASPxTextBox ID="BASPxTextBox2" runat="server" XpoPole="Orientacne" />
   <es:bASPxGridLookup ID="bASPxGridLookup2" runat="server" XpoPole="Stat" KeyFieldName="Oid"><Columns><dx:GridViewDataTextColumn FieldName="Oid" /></Columns></es:bASPxGridLookup>
   <es:bASPxTextBox ID="BASPxTextBox4" runat="server" XpoPole="Popis" />
-<es:bXpoDataSource ID="XpoDataSourceStat" runat="server" />
+<es:bXpoDataSource ID="XpoDataSourceStat" runat="server" TypeName="ObneDor.EcoSun.Data.tStat" />

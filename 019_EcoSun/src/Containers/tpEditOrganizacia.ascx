@@ -37,20 +37,20 @@
   <es:bASPxSpinEdit ID="bASPxSpinEdit3" runat="server" XpoPole="Rating3" />
   <es:bASPxSpinEdit ID="bASPxSpinEdit4" runat="server" XpoPole="Rating4" />
 </dx:ASPxFormLayout>
-<es:bXpoDataSource ID="XpoDataSourceKategoria1" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKategoria2" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKategoria3" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceTypOrganizacie" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceStavKontaktu" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceZdrojKontaktu" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourcePostovaAdresa" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceDolezitostKontaktu" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceOsoba" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourcePriradeny" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceOrganizacia" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo1" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo2" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo3" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo4" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceOrganizacnaJednotka" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceSkupinaPartnerov" runat="server" />
+<es:bXpoDataSource ID="XpoDataSourceKategoria1" runat="server" TypeName="ObneDor.EcoSun.Data.tKategoriaKontaktu1" />
+<es:bXpoDataSource ID="XpoDataSourceKategoria2" runat="server" TypeName="ObneDor.EcoSun.Data.tKategoriaKontaktu2" />
+<es:bXpoDataSource ID="XpoDataSourceKategoria3" runat="server" TypeName="ObneDor.EcoSun.Data.tKategoriaKontaktu3" />
+<es:bXpoDataSource ID="XpoDataSourceTypOrganizacie" runat="server" TypeName="ObneDor.EcoSun.Data.tTypOrganizacie" />
+<es:bXpoDataSource ID="XpoDataSourceStavKontaktu" runat="server" TypeName="ObneDor.EcoSun.Data.tStavKontaktu" />
+<es:bXpoDataSource ID="XpoDataSourceZdrojKontaktu" runat="server" TypeName="ObneDor.EcoSun.Data.tZdrojKontaktu" />
+<es:bXpoDataSource ID="XpoDataSourcePostovaAdresa" runat="server" TypeName="ObneDor.EcoSun.Data.tAdresa" />
+<es:bXpoDataSource ID="XpoDataSourceDolezitostKontaktu" runat="server" TypeName="ObneDor.EcoSun.Data.tDolezitostKontaktu" />
+<es:bXpoDataSource ID="XpoDataSourceOsoba" runat="server" TypeName="ObneDor.EcoSun.Data.tOsoba" />
+<es:bXpoDataSource ID="XpoDataSourcePriradeny" runat="server" TypeName="ObneDor.Fw.Data.tUzivatel" />
+<es:bXpoDataSource ID="XpoDataSourceOrganizacia" runat="server" TypeName="ObneDor.EcoSun.Data.tOrganizacia" />
+<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo1" runat="server" TypeName="ObneDor.EcoSun.Data.tKomunikacneCislo" />
+<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo2" runat="server" TypeName="ObneDor.EcoSun.Data.tKomunikacneCislo" />
+<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo3" runat="server" TypeName="ObneDor.EcoSun.Data.tKomunikacneCislo" />
+<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo4" runat="server" TypeName="ObneDor.EcoSun.Data.tKomunikacneCislo" />
+<es:bXpoDataSource ID="XpoDataSourceOrganizacnaJednotka" runat="server" TypeName="ObneDor.EcoSun.Data.tOrganizacnaJednotka" />
+<es:bXpoDataSource ID="XpoDataSourceSkupinaPartnerov" runat="server" TypeName="ObneDor.EcoSun.Data.tSkupinaPartnerov" />

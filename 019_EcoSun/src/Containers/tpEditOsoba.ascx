@@ -26,19 +26,19 @@
   <es:bASPxTextBox ID="BASPxTextBoxFunkcia1" runat="server" XpoPole="Tag1" />
   <es:bASPxTextBox ID="BASPxTextBoxPriezvisko1" runat="server" XpoPole="RodnePriezvisko" />
 </dx:ASPxFormLayout>
-<es:bXpoDataSource ID="XpoDataSourceTitul" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceOrganizacia" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceZaradenie" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourcePrevadzka" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceStavOsoby" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceDolezitostOsoby" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceZdrojOsoby" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKategoriaOsoby1" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKategoriaOsoby2" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKategoriaOsoby3" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo1" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo2" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo3" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo4" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourcePriradeny" runat="server" />
-<es:bXpoDataSource ID="XpoDataSourceAdresa" runat="server" />
+<es:bXpoDataSource ID="XpoDataSourceTitul" runat="server" TypeName="ObneDor.EcoSun.Data.tTitul" />
+<es:bXpoDataSource ID="XpoDataSourceOrganizacia" runat="server" TypeName="ObneDor.EcoSun.Data.tOrganizacia" />
+<es:bXpoDataSource ID="XpoDataSourceZaradenie" runat="server" TypeName="ObneDor.EcoSun.Data.tZaradenieOsoby" />
+<es:bXpoDataSource ID="XpoDataSourcePrevadzka" runat="server" TypeName="ObneDor.EcoSun.Data.tPrevadzka" />
+<es:bXpoDataSource ID="XpoDataSourceStavOsoby" runat="server" TypeName="ObneDor.EcoSun.Data.tStavOsoby" />
+<es:bXpoDataSource ID="XpoDataSourceDolezitostOsoby" runat="server" TypeName="ObneDor.EcoSun.Data.tDolezitostOsoby" />
+<es:bXpoDataSource ID="XpoDataSourceZdrojOsoby" runat="server" TypeName="ObneDor.EcoSun.Data.tZdrojOsoby" />
+<es:bXpoDataSource ID="XpoDataSourceKategoriaOsoby1" runat="server" TypeName="ObneDor.EcoSun.Data.tKategoriaOsoby1" />
+<es:bXpoDataSource ID="XpoDataSourceKategoriaOsoby2" runat="server" TypeName="ObneDor.EcoSun.Data.tKategoriaOsoby2" />
+<es:bXpoDataSource ID="XpoDataSourceKategoriaOsoby3" runat="server" TypeName="ObneDor.EcoSun.Data.tKategoriaOsoby3" />
+<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo1" runat="server" TypeName="ObneDor.EcoSun.Data.tKomunikacneCislo" />
+<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo2" runat="server" TypeName="ObneDor.EcoSun.Data.tKomunikacneCislo" />
+<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo3" runat="server" TypeName="ObneDor.EcoSun.Data.tKomunikacneCislo" />
+<es:bXpoDataSource ID="XpoDataSourceKomunikacneCislo4" runat="server" TypeName="ObneDor.EcoSun.Data.tKomunikacneCislo" />
+<es:bXpoDataSource ID="XpoDataSourcePriradeny" runat="server" TypeName="ObneDor.Fw.Data.tUzivatel" />
+<es:bXpoDataSource ID="XpoDataSourceAdresa" runat="server" TypeName="ObneDor.EcoSun.Data.tAdresa" />
