@@ -48,6 +48,8 @@ namespace DevExpress.Web.ASPxEditors
         public bool IsValid { get; set; } = true;
         // Client-side editing on or off: the control is enabled or not.
         public bool ClientEnabled { get { return Enabled; } set { Enabled = value; } }
+        // Whether the editor takes input (the edit form saves only such editors).
+        public new bool IsEnabled() { return base.IsEnabled; }
         public virtual object Value { get { return string.IsNullOrEmpty(Text) ? null : Text; } set { Text = value == null ? "" : Convert.ToString(value); } }
     }
     public class ASPxMemo : TextBox
@@ -61,6 +63,8 @@ namespace DevExpress.Web.ASPxEditors
         public bool IsValid { get; set; } = true;
         // Client-side editing on or off: the control is enabled or not.
         public bool ClientEnabled { get { return Enabled; } set { Enabled = value; } }
+        // Whether the editor takes input (the edit form saves only such editors).
+        public new bool IsEnabled() { return base.IsEnabled; }
         public virtual object Value { get { return string.IsNullOrEmpty(Text) ? null : Text; } set { Text = value == null ? "" : Convert.ToString(value); } }
         public ASPxMemo() { TextMode = TextBoxMode.MultiLine; }
     }
@@ -75,6 +79,8 @@ namespace DevExpress.Web.ASPxEditors
         public bool IsValid { get; set; } = true;
         // Client-side editing on or off: the control is enabled or not.
         public bool ClientEnabled { get { return Enabled; } set { Enabled = value; } }
+        // Whether the editor takes input (the edit form saves only such editors).
+        public new bool IsEnabled() { return base.IsEnabled; }
         public virtual object Value { get { DateTime d; return DateTime.TryParse(Text, CultureInfo.CurrentCulture, DateTimeStyles.None, out d) ? (object)d : null; } set { Text = value == null || value is DBNull ? "" : Convert.ToDateTime(value).ToShortDateString(); } }
         public DateTime Date { get { var v = Value; return v == null ? DateTime.MinValue : (DateTime)v; } set { Value = value; } }
     }
@@ -89,6 +95,8 @@ namespace DevExpress.Web.ASPxEditors
         public bool IsValid { get; set; } = true;
         // Client-side editing on or off: the control is enabled or not.
         public bool ClientEnabled { get { return Enabled; } set { Enabled = value; } }
+        // Whether the editor takes input (the edit form saves only such editors).
+        public new bool IsEnabled() { return base.IsEnabled; }
         public virtual object Value { get { decimal d; return decimal.TryParse(Text, NumberStyles.Number, CultureInfo.CurrentCulture, out d) ? (object)d : null; } set { Text = value == null || value is DBNull ? "" : Convert.ToDecimal(value).ToString(CultureInfo.CurrentCulture); } }
         public decimal Number { get { var v = Value; return v == null ? 0m : (decimal)v; } set { Value = value; } }
     }
@@ -103,6 +111,9 @@ namespace DevExpress.Web.ASPxEditors
         public bool IsValid { get; set; } = true;
         // Client-side editing on or off: the control is enabled or not.
         public bool ClientEnabled { get { return Enabled; } set { Enabled = value; } }
+        // Whether the editor takes input (the edit form saves only such editors).
+        public new bool IsEnabled() { return base.IsEnabled; }
+        public bool ReadOnly { get; set; }
         public virtual object Value { get { return Checked; } set { Checked = value != null && !(value is DBNull) && Convert.ToBoolean(value); } }
     }
     // Its inner tags are properties (no default Items: the list's own Items is hidden by the combo box's).
@@ -118,6 +129,9 @@ namespace DevExpress.Web.ASPxEditors
         public bool IsValid { get; set; } = true;
         // Client-side editing on or off: the control is enabled or not.
         public bool ClientEnabled { get { return Enabled; } set { Enabled = value; } }
+        // Whether the editor takes input (the edit form saves only such editors).
+        public new bool IsEnabled() { return base.IsEnabled; }
+        public bool ReadOnly { get; set; }
         public virtual object Value { get { return SelectedItem == null ? null : SelectedItem.Value; } set { ClearSelection(); var it = value == null ? null : base.Items.FindByValue(Convert.ToString(value)); if (it != null) it.Selected = true; } }
         public EditButtonCollection Buttons { get; } = new EditButtonCollection();
         public Style ButtonStyle { get; } = new Style();
