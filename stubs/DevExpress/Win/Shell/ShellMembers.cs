@@ -192,6 +192,7 @@ namespace DevExpress.XtraLayout
         {
             var i = new LayoutControlItem { Text = text, Control = control };
             Root.AddItem(i, baseItem, insertType);
+            if (control != null && control.Parent != this) Controls.Add(control);
             return i;
         }
     }
