@@ -181,7 +181,7 @@ Public Class tDokladPI
             End If
             MyBase.SpracujPrevod(Protidoklad)
         End If
-        If Typ?.JePrevodVyroba Then 'VYROBA -> SKLAD
+        If JePrevodVyroba() Then 'VYROBA -> SKLAD
             ZdrojPrevodu = False
             If Protidoklad Is Nothing Then
                 Protidoklad = New tDokladVI(Uow)

@@ -192,7 +192,7 @@ Public Class VyrobaTesty
     End Sub
 
     ''' <summary>"Príjem HV" on the order: the receipt date asked is confirmed, the generated documents' list closed.</summary>
-    Private Shared Sub PrijemHV(panel As uPanelGridVyrobnyPrikaz)
+    Friend Shared Sub PrijemHV(panel As uPanelGridVyrobnyPrikaz)
         Dim datumPotvrdeny As Boolean = False
         Dim zoznamZavrety As Boolean = False
         Using datum As New Timer With {.Interval = 150}

@@ -508,12 +508,11 @@ Public Class Vyroba
 
         Fw.Win.SpolFun.WaitForStartApp(True, "Ruším doklady...", "ČP", Nothing, Nothing, False)
 
-        ' The deletions are validated and committed while the order is in state "V". The state is
-        ' cleared in a second commit, and only if the first one succeeded.
+        ' The state is cleared before the deletions, so they are validated and committed on an open
+        ' order (a closed order and its documents refuse both).
         VP.Stav = ""
         If VP.DokladVydajNV IsNot Nothing Then VP.DokladVydajNV.Delete()
         If VP.DokladPrijemHV IsNot Nothing Then VP.DokladPrijemHV.Delete()
-        VP.Stav = "V"
 
         Try
             If Uow.Validacia(Fw.Data.eUowValidacia.AutoAktualizovatZaznamyKtorychSaToTyka) Then Uow.CommitChanges() Else Sprava = Uow.ValidacnaSprava() : lOK = False
