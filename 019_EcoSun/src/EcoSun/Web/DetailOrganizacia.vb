@@ -27,4 +27,46 @@ Public Class DetailOsoba
         ucEditControl.EditTemplate = GetType(tpEditOsoba)
     End Sub
 End Class
+
+''' <summary>
+''' The premises' edit page (tPrevadzka's AspEditPage, the premises grid's EditPage) over the premises template.
+''' </summary>
+Public Class DetailPrevadzka
+    Inherits bAspPageDetail
+
+    Protected WithEvents ucEditPrevadzka As ucEdit
+
+    Private Sub ucEditPrevadzka_PredInit(ucEditControl As ucEdit) Handles ucEditPrevadzka.PredInit
+        ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tPrevadzka)
+        ucEditControl.EditTemplate = GetType(tpEditPrevadzka)
+    End Sub
+End Class
+
+''' <summary>
+''' The equipment's edit page (the equipment grid's EditPage).
+''' </summary>
+Public Class DetailZariadenie
+    Inherits bAspPageDetail
+
+    Protected WithEvents ucEditZariadenie As ucEdit
+
+    Private Sub ucEditZariadenie_PredInit(ucEditControl As ucEdit) Handles ucEditZariadenie.PredInit
+        ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tZariadenie)
+        ucEditControl.EditTemplate = GetType(tpEditZariadenie)
+    End Sub
+End Class
+
+''' <summary>
+''' The communication number's edit page (tKomunikacneCislo's AspEditPage, the numbers grid's EditPage).
+''' </summary>
+Public Class DetailKomunikacneCislo
+    Inherits bAspPageDetail
+
+    Protected WithEvents ucEditKomunikacneCislo As ucEdit
+
+    Private Sub ucEditKomunikacneCislo_PredInit(ucEditControl As ucEdit) Handles ucEditKomunikacneCislo.PredInit
+        ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tKomunikacneCislo)
+        ucEditControl.EditTemplate = GetType(Global.SelneRix.Web.tpEditKomunikacneCislo)
+    End Sub
+End Class
 End Namespace

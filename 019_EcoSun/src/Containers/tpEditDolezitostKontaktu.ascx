@@ -1,0 +1,4 @@
+<%@ Control Language="C#" AutoEventWireup="false" Inherits="EcoSun.Web.tpEditDolezitostKontaktu" %>
+<%@ Register TagPrefix="uc" TagName="ucEditMenuControl" Src="~/Containers/ucEditMenuControl.ascx" %>
+<uc:ucEditMenuControl ID="EditMenu1" runat="server" />
+<es:bASPxTextBox ID="bASPxTextBox1" runat="server" XpoPole="Nazov" />

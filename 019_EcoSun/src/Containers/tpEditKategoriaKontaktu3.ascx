@@ -1,0 +1,4 @@
+<%@ Control Language="C#" AutoEventWireup="false" Inherits="SelneRix.Web.tpEditKategoriaKontaktu3" %>
+<%@ Register TagPrefix="uc" TagName="ucEditMenuControlSelneRix" Src="~/Containers/ucEditMenuControlSelneRix.ascx" %>
+<uc:ucEditMenuControlSelneRix ID="EditMenu1" runat="server" />
+<sr:bASPxTextBox ID="bASPxTextBox1" runat="server" XpoPole="Nazov" />

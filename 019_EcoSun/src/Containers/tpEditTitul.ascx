@@ -1,0 +1,7 @@
+<%@ Control Language="C#" AutoEventWireup="false" Inherits="EcoSun.Web.tpEditTitul" %>
+<%@ Register TagPrefix="uc" TagName="ucEditMenuControl" Src="~/Containers/ucEditMenuControl.ascx" %>
+<uc:ucEditMenuControl ID="EditMenu1" runat="server" />
+<es:bASPxLabel ID="bASPxLabel1" runat="server" />
+<es:bASPxTextBox ID="ASPxTextBox1" runat="server" XpoPole="Titul" />
+<es:bASPxLabel ID="bASPxLabel2" runat="server" />
+<es:bASPxTextBox ID="BASPxTextBox1" runat="server" XpoPole="TitulPopis" />
