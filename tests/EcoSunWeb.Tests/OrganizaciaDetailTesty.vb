@@ -15,7 +15,7 @@ Public Class OrganizaciaDetailTesty
     End Sub
 
     ''' <summary> Opens the edit page, fills its editors (by their IDs) and posts the save as the edit grid's UpdateEdit. </summary>
-    Private Function Uloz(cesta As String, polia As Dictionary(Of String, String)) As String
+    Friend Function Uloz(cesta As String, polia As Dictionary(Of String, String)) As String
         Dim stranka = W.Text(cesta)
         Dim hodnoty As New Dictionary(Of String, String)
         For Each m As Match In Regex.Matches(stranka, "<input[^>]*type=""hidden""[^>]*>")

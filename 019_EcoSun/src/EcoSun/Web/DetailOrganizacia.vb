@@ -27,4 +27,17 @@ Public Class DetailOsoba
         ucEditControl.EditTemplate = GetType(tpEditOsoba)
     End Sub
 End Class
+''' <summary>
+''' The task's edit page (tUloha's AspEditPage, the tasks' and centre's grids' EditPage).
+''' </summary>
+Public Class DetailUlohy
+    Inherits bAspPageDetail
+
+    Protected WithEvents ucEditUloha As ucEdit
+
+    Private Sub ucEditUloha_PredInit(ucEditControl As ucEdit) Handles ucEditUloha.PredInit
+        ucEditControl.TypTabulky = GetType(ObneDor.EcoSun.Data.tUloha)
+        ucEditControl.EditTemplate = GetType(tpEditUloha)
+    End Sub
+End Class
 End Namespace
