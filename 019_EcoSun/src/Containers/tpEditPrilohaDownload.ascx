@@ -1,0 +1,1 @@
+<%@ Control Language="C#" AutoEventWireup="false" Inherits="EcoSun.Web.tpEditPrilohaDownload" %>

@@ -1,0 +1,5 @@
+<%@ Page Language="C#" AutoEventWireup="false" MasterPageFile="~/EditDetail.Master" Inherits="EcoSun.Web.DetailPriloha" %>
+<%@ Register TagPrefix="uc" TagName="ucEdit" Src="~/Containers/ucEdit.ascx" %>
+<asp:Content ContentPlaceHolderID="ContentPlaceHolderEcoSunMaster" runat="server">
+  <uc:ucEdit ID="ucEditPriloha" runat="server" />
+</asp:Content>
