@@ -25,6 +25,8 @@ Public Class Opravnenia
         Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.Ju, "JU_AktualizaciaRoka", "Aktualizácia roka", "Funkcie")
         ' The month locks' right (014 MenuPU and MenuJU open ZamkyObdobi by it, which enables its editors by it too).
         Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.Pu, "PU_ZamknutieObdobi", "Zamknutie období", "Funkcie")
+        ' The trade module's right for the same window (014 ZamkyObdobi), also asked by MenuOasis's year lock.
+        Opravnenie.VytvorTypOpravnenia(luow, eAplikaciaTyp.Oasis, "FENREVEL_ZamknutieObdobi", "Zamknutie období", "Funkcie")
         ' Removal runs after registration in the same unit of work, so the delete call comes last.
         ' If a code listed in VymazNepouzivaneOpravnenia were also added to
         ' VytvorCiselnikOpravneniAgenda, every run would create it and then delete it again.
