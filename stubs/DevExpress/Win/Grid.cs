@@ -101,7 +101,7 @@ namespace DevExpress.XtraGrid
         public StyleFormatCondition this[object tag] => this.FirstOrDefault(c => Equals(c.Tag, tag));
         public int Add(StyleFormatCondition c) => List.Add(c);
         public void AddRange(StyleFormatCondition[] cs) { foreach (var c in cs) Add(c); }
-        public void Remove(StyleFormatCondition c) => List.Remove(c);
+        public void Remove(StyleFormatCondition c) { if (List.Contains(c)) List.Remove(c); }
         public bool Contains(StyleFormatCondition c) => List.Contains(c);
         public void BeginUpdate() { }
         public void EndUpdate() { }
