@@ -206,10 +206,30 @@ namespace DevExpress.Web.ASPxTimer
 }
 namespace DevExpress.Web.ASPxHiddenField
 {
-    // The values the page keeps between requests by name (in its view state).
-    public class ASPxHiddenField : Control
+    // The values the page keeps between requests by name (in its view state); they go to the browser in a hidden
+    // input (name=value pairs URL-encoded, joined by ;) whose posted values the client script may have changed, as the real one.
+    public class ASPxHiddenField : Control, IPostBackDataHandler
     {
         public string ClientInstanceName { get; set; }
+        protected override void Render(HtmlTextWriter writer)
+        {
+            var hodnoty = new List<string>();
+            foreach (string k in ViewState.Keys)
+                if (k.StartsWith("hf_")) hodnoty.Add(HttpUtility.UrlEncode(k.Substring(3)) + "=" + HttpUtility.UrlEncode(Convert.ToString(ViewState[k])));
+            writer.Write("<input type=\"hidden\" name=\"{0}\" value=\"{1}\" />", UniqueID, HttpUtility.HtmlAttributeEncode(string.Join(";", hodnoty)));
+        }
+        // A value the browser changed comes back as text; one it left keeps its type.
+        public bool LoadPostData(string postDataKey, System.Collections.Specialized.NameValueCollection postCollection)
+        {
+            foreach (var par in (postCollection[postDataKey] ?? "").Split(new[] { ';' }, StringSplitOptions.RemoveEmptyEntries))
+            {
+                var kv = par.Split(new[] { '=' }, 2);
+                string k = HttpUtility.UrlDecode(kv[0]), v = kv.Length > 1 ? HttpUtility.UrlDecode(kv[1]) : "";
+                if (v != Convert.ToString(Get(k))) Set(k, v);
+            }
+            return false;
+        }
+        public void RaisePostDataChangedEvent() { }
         public void Set(string name, object value) { ViewState["hf_" + name] = value; }
         public object Get(string name) { return ViewState["hf_" + name]; }
         public bool Contains(string name) { return ViewState["hf_" + name] != null; }

@@ -1,0 +1,5 @@
+<%@ Page Language="C#" AutoEventWireup="false" MasterPageFile="~/EditDetail.Master" Inherits="EcoSun.Web.DetailTestovanie" %>
+<%@ Register TagPrefix="uc" TagName="ucEdit" Src="~/Containers/ucEdit.ascx" %>
+<asp:Content ContentPlaceHolderID="ContentPlaceHolderEcoSunMaster" runat="server">
+  <uc:ucEdit ID="ucEditTestovanie" runat="server" />
+</asp:Content>
