@@ -16,26 +16,31 @@ Public Class NastaveniaTesty
         Return Regex.Matches(W.Text("Forms/Nastavenia.aspx"), "<option selected=""selected"" value=""([^""]*)""").Cast(Of Match)().Select(Function(m) m.Groups(1).Value).ToArray()
     End Function
 
+    ''' <summary> Logs the second user in (a new session). </summary>
+    Private Sub PrihlasAsistentku()
+        W.NovaRelacia()
+        Dim odpoved = W.PosliFormular("Forms/Login.aspx", New Dictionary(Of String, String) From {
+            {"ASPxTextBoxLoginMeno", "asistentka"}, {"ASPxTextBoxHeslo", "Leto2026"}, {"ASPxButtonPrihlasit", "Prihlásiť"}})
+        Assert.Equal(HttpStatusCode.Found, odpoved.StatusCode)
+    End Sub
+
     <Fact>
     Public Sub SkinAPismoUlozenePreUzivatela()
         Using uow As New UnitOfWorkEcoSun(W.Prostredie.App)
             Dim u As New tUzivatel(uow) With {.LoginMeno = "asistentka", .Heslo = "Leto2026"}
             uow.CommitChanges()
         End Using
-        W.Prihlas()
+        PrihlasAsistentku()
         Assert.Equal({"Aqua", "Bežné"}, Vybrane())
         Dim ulozit = W.PosliFormular("Forms/Nastavenia.aspx", New Dictionary(Of String, String) From {
             {"bASPxComboBoxSkin", "DevEx"}, {"bASPxComboBoxFont", "Veľké"}, {"bASPxButtonUlozit", "Uložiť"}})
         Assert.True(HttpStatusCode.Found = ulozit.StatusCode, ulozit.Content.ReadAsStringAsync().Result)
         Assert.EndsWith("/Forms/Nastavenia.aspx", ulozit.Headers.Location.OriginalString)
 
-        W.Prihlas()
+        PrihlasAsistentku()
         Assert.Equal({"DevEx", "Veľké"}, Vybrane())
 
-        W.NovaRelacia()
-        Dim druhy = W.PosliFormular("Forms/Login.aspx", New Dictionary(Of String, String) From {
-            {"ASPxTextBoxLoginMeno", "asistentka"}, {"ASPxTextBoxHeslo", "Leto2026"}, {"ASPxButtonPrihlasit", "Prihlásiť"}})
-        Assert.Equal(HttpStatusCode.Found, druhy.StatusCode)
+        W.Prihlas()
         Assert.Equal({"Aqua", "Bežné"}, Vybrane())
     End Sub
 End Class

@@ -3,7 +3,8 @@ Imports System.Net.Http
 Imports System.Text.RegularExpressions
 
 ''' <summary> 019's SelneRix testing pages over HTTP: a page on the testing master (Testovanie1.aspx) sends an anonymous
-''' browser to the log-in page, after which it goes to the testing grid; a testing request entered on its edit page
+''' browser to the log-in page, after which it goes to the testing grid (the password page opens on that master, the
+''' mail page lists the users); a testing request entered on its edit page
 ''' (DetailTestovanie.aspx) with the "save and send the request" button (the edit form's hidden field says which button,
 ''' then the grid's UpdateEdit saves) is listed in the testing grid and e-mailed through the SMTP stand-in to the
 ''' addresses in its "for information" field. </summary>
@@ -43,6 +44,8 @@ Public Class TestovanieTesty
             Assert.Equal(HttpStatusCode.Found, prihlasenie.StatusCode)
             Assert.EndsWith("/Forms/GridTestovanie.aspx", prihlasenie.Headers.Location.OriginalString)
             Assert.Contains("Používateľ: " & WebEcoSun.Meno, W.Text("Forms/Testovanie1.aspx"))
+            Assert.Contains("Pôvodné heslo", W.Text("Forms/TestovanieZmenaHesla.aspx"))
+            Assert.Contains(">" & WebEcoSun.Meno & "<", W.Text("Forms/TestovanieMaily.aspx"))
 
             ' The edit page as the browser posts its "save and send" button: the editors, the hidden field's button
             ' name (its client script sets it), the grid's UpdateEdit.
