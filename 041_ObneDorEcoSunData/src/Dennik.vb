@@ -160,6 +160,17 @@ Partial Public Class tDennik : Inherits tDennikBase
         ' The journal line's rules (the base line rules with the commit, delete and saldo ones), shared by all lines.
         InitValidator(PridajValidator(New tDennikValidator))
     End Sub
+    ''' <summary>
+    ''' The line's period follows its date as XpoEcoSunObdobie's does (the month in a calendar year), except on a line of
+    ''' the opening period (NulteObdobie); the document takes its period from its first line, the ledger and the locks read it.
+    ''' </summary>
+    Protected Overrides Sub OnChanged(propertyName As String, oldValue As Object, newValue As Object)
+        MyBase.OnChanged(propertyName, oldValue, newValue)
+        If AplikacnaLogikaVypnuta OrElse IsLoading OrElse NulteObdobie OrElse propertyName <> NameOf(Datum) Then Return
+        With Uow.AplikaciaData.ROT.AppRok
+            ObdobieMesiac = If(.JeKalendarny, Datum.Month, .ObdobieZDatumu(Datum))
+        End With
+    End Sub
     <Association("dennik-doklad")>
     Public Property DennikDoklad As tDennikDoklad
         Get
