@@ -33,12 +33,11 @@ Partial Public Class NastavenieDatabazyTesty
     End Sub
 
     ' A database stored at version 3823 is brought up: KonverziaV3824 (after saving an order the stock cards
-    ' are not recounted) runs, the code lists are filled again, the version becomes the needed one.
+    ' are not recounted) runs, the version becomes the needed one.
     <Fact>
     Public Sub StarsiaDatabazaPrejdeKonverziami()
         Using p As New EcoSunProstredie()
             Using uow As New UnitOfWorkEcoSun(p.App)
-                Euro(uow).Nazov = "vlastné"
                 Oasis(uow).PoUlozeniObjPrepocitatKarty = True
                 uow.FindObject(Of tNastaveniaGlobal)(Nothing).VerziaDat = 3823
                 uow.CommitChanges()
@@ -47,7 +46,26 @@ Partial Public Class NastavenieDatabazyTesty
             p.Nastav()
             Using uow As New UnitOfWorkEcoSun(p.App)
                 Assert.False(Oasis(uow).PoUlozeniObjPrepocitatKarty)
-                Assert.Equal("euro", Euro(uow).Nazov)
+            End Using
+            Assert.Equal(3865, p.App.AktualnaVerziaDat)
+        End Using
+    End Sub
+
+    ' A second start finds the version stored: no code list is filled again, no KonverziaV* rule runs again.
+    <Fact>
+    Public Sub DruheSpustenieNicNeopakuje()
+        Using p As New EcoSunProstredie()
+            Using uow As New UnitOfWorkEcoSun(p.App)
+                Dim mena = Euro(uow)
+                mena.Nazov = "vlastné"
+                mena.Save()
+                Oasis(uow).PoUlozeniObjPrepocitatKarty = True
+                uow.CommitChanges()
+            End Using
+            p.Nastav()
+            Using uow As New UnitOfWorkEcoSun(p.App)
+                Assert.Equal("vlastné", Euro(uow).Nazov)
+                Assert.True(Oasis(uow).PoUlozeniObjPrepocitatKarty)
             End Using
             Assert.Equal(3865, p.App.AktualnaVerziaDat)
         End Using
