@@ -48,7 +48,9 @@ Public Enum eAplikaciaTyp
     [Default] = 1016
     desktop = 1017
     ESHOP = 1018
-    Fenrevel = 1019
+    ' The trade module: its licence (AppFENREVEL), its bridges and the module switch name it Fenrevel, its menu, year and
+    ' rights Oasis.
+    Fenrevel = Oasis
     Fn = 1020
     Nadpisy = 1021
     NeurcenyModResSelneRixAdvanceDefault = 1022
