@@ -122,7 +122,11 @@ Public Module SpolFun
         ' Bound through EditValueObject, the lookup holds the row's key and fetches its object by it (bLookUpEditBase's
         ' XpViewSun path, taken in its object mode), as BindSearchLookUpEditLinq sets it for a query.
         Dim objekt = TryCast(lLookUpEdit, bLookUpEditBase)
-        If lVlastnostEditora = "EditValueObject" AndAlso objekt IsNot Nothing AndAlso view?.ObjectClassInfo?.KeyProperty IsNot Nothing Then
+        ' A member of a plain object (a dialog's helper) typed as the view's class holds the row's object too, and the
+        ' lookup gives it as EditValueObject (002 FormRozdielovyID reads its document types so).
+        Dim clenTyp = If(lEditCollection Is Nothing OrElse TypeOf lEditCollection Is XPBaseObject OrElse String.IsNullOrEmpty(lDataMember) OrElse lDataMember.Contains("!") OrElse lDataMember.Contains("."), Nothing, lEditCollection.GetType().GetProperty(lDataMember)?.PropertyType)
+        Dim objektovyClen = clenTyp IsNot Nothing AndAlso view?.ObjectClassInfo?.KeyProperty IsNot Nothing AndAlso clenTyp.IsAssignableFrom(view.ObjectClassInfo.ClassType)
+        If (lVlastnostEditora = "EditValueObject" OrElse objektovyClen) AndAlso objekt IsNot Nothing AndAlso view?.ObjectClassInfo?.KeyProperty IsNot Nothing Then
             objekt.jeLinq = True
             objekt.EditValueObjectType = view.ObjectClassInfo.ClassType
             objekt.Properties.ValueMember = view.ObjectClassInfo.KeyProperty.Name
@@ -130,7 +134,7 @@ Public Module SpolFun
         Naviaz(lLookUpEdit, If(String.IsNullOrEmpty(lVlastnostEditora), "EditValue", lVlastnostEditora), lEditCollection, lDataMember)
         ' A member ending in "!" holds the object the view's row stands for (as _frmEditDetail's NaviazViewNaObjekt
         ' does for the edited object): the lookup's value is the row's key, the member the object of the view's session.
-        If Not If(lDataMember, "").EndsWith("!") OrElse view?.ObjectClassInfo?.KeyProperty Is Nothing OrElse edit Is Nothing OrElse edit.DataBindings.Count = 0 Then Return
+        If Not (If(lDataMember, "").EndsWith("!") OrElse objektovyClen) OrElse view?.ObjectClassInfo?.KeyProperty Is Nothing OrElse edit Is Nothing OrElse edit.DataBindings.Count = 0 Then Return
         Dim kluc = view.ObjectClassInfo.KeyProperty.Name
         If view.Properties.Count = 0 Then
             For Each clen In New String() {kluc, lDisplayMember}.Concat(If(lStlpce, New String() {})).Select(Function(x) x.TrimStart("$"c)).Distinct()
@@ -138,7 +142,7 @@ Public Module SpolFun
             Next
         End If
         edit.Properties.ValueMember = kluc
-        If objekt?.jeLinq Then Return
+        If objekt?.jeLinq AndAlso Not objektovyClen Then Return
         AddHandler edit.DataBindings(0).Format, Sub(s, e) If TypeOf e.Value Is PersistentBase Then e.Value = view.Session.GetKeyValue(e.Value)
         AddHandler edit.DataBindings(0).Parse, Sub(s, e) e.Value = If(ObneDor.Fw.Data.DataSpolFun.MaHodnotu(e.Value), view.Session.GetObjectByKey(view.ObjectClassInfo, e.Value), Nothing)
     End Sub
