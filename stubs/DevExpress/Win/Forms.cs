@@ -31,6 +31,17 @@ namespace DevExpress.XtraEditors
         public bool IsMdiChildForm => IsMdiChild;
         public Color ActiveGlowColor { get; set; }
         public Color InactiveGlowColor { get; set; }
+        // Mono's Form validates every selectable child when it closes (WM_CLOSE calls ValidateChildren()), hidden ones
+        // too; Windows Forms validates only the active control there, which is never a hidden one: so hidden ones
+        // are left out while it closes.
+        int zatvaranie;
+        protected override void WndProc(ref Message m)
+        {
+            if (m.Msg != 0x0010) { base.WndProc(ref m); return; }
+            zatvaranie++;
+            try { base.WndProc(ref m); } finally { zatvaranie--; }
+        }
+        public override bool ValidateChildren() => zatvaranie > 0 ? ValidateChildren(ValidationConstraints.Selectable | ValidationConstraints.Visible) : base.ValidateChildren();
     }
     public partial class FormIconOptions { public Image Image { get; set; } public object SvgImage { get; set; } public Icon Icon { get; set; } public bool ShowIcon { get; set; } = true; public Image LargeImage { get; set; } }
     public partial class XtraUserControl : UserControl
