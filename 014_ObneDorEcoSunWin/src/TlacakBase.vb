@@ -576,13 +576,17 @@ Public Class TlacakBase
         ' The FDF opens with the shell's associated program, and this waits until that process
         ' exits. The attachment is created only after the viewer is closed.
         proc.StartInfo.FileName = Path.Combine(tempUserDirectory, lTargetFDFName)
-        proc.Start()
+        Try
+            proc.Start()
+        Catch ex As System.ComponentModel.Win32Exception ' no program opens the FDF (Mono has no file association): nothing to wait for
+            proc = Nothing
+        End Try
 
         Dim lFileInfo As IO.FileInfo = My.Computer.FileSystem.GetFileInfo(Path.Combine(tempUserDirectory, lTargetPDFName))
         ' The read-only flag is cleared so the target PDF can be written even if it came from a
         ' read-only template.
         lFileInfo.IsReadOnly = False
-        proc.WaitForExit()
+        If proc IsNot Nothing Then proc.WaitForExit()
         lExportPDF.VytvorPDFPrilohuZoSuboruFDF(tempUserDirectory, lTargetPDFName, lTargetFDFName, lExportPDF.sourceObject)
 
 

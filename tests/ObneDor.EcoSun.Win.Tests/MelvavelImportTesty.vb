@@ -43,8 +43,9 @@ Public Class MelvavelImportTesty
     ''' TlacakKazualii): the baptism of Ján Hronec picked and Tlačiť pressed. The certificate's form data
     ''' (ExportToFdfMelvavel: the field Osoba, named after the baptism's person, gets his full name) is written beside a
     ''' copy of the PDF form the user keeps in the FDF folder, in the user's Kazualie/Krsty folder. Read back through the
-    ''' stand-in's FDF reader (PdfDocumentProcessor.Import), the field holds his name. (The print then opens the FDF in
-    ''' the desktop's viewer and waits for it, and only after that merges it into the PDF: no viewer opens a file here.)
+    ''' stand-in's FDF reader (PdfDocumentProcessor.Import), the field holds his name. The print then opens the FDF in
+    ''' the desktop's viewer (none here: Mono has no file association) and merges it into the PDF: the merged certificate's
+    ''' field holds his name.
     ''' </summary>
     <Fact>
     Public Sub SvedectvoOKrste_Tlac_ZapiseFormularSMenom()
@@ -56,6 +57,12 @@ Public Class MelvavelImportTesty
         citac.Import(fdf, DevExpress.Pdf.PdfFormDataFormat.Fdf)
         Assert.Contains("Ján", citac.FormData("Osoba"))
         Assert.Contains("Hronec", citac.FormData("Osoba"))
+        Using d = UglyToad.PdfPig.PdfDocument.Open(Path.Combine(beh.Vystup, "Svedectvo o krste svätom_data_merged.pdf"))
+            Dim formular As UglyToad.PdfPig.AcroForms.AcroForm = Nothing
+            Assert.True(d.TryGetForm(formular))
+            Dim pole = formular.Fields.OfType(Of UglyToad.PdfPig.AcroForms.Fields.AcroTextField)().Single()
+            Assert.Equal(citac.FormData("Osoba"), pole.Value)
+        End Using
     End Sub
 End Class
 
@@ -163,7 +170,7 @@ Public NotInheritable Class MelvavelImportBeh
                 Try
                     GetType(Control).GetMethod("OnClick", Reflection.BindingFlags.Instance Or Reflection.BindingFlags.NonPublic).Invoke(Prvok(Of Button)(f, "cmdTlacimTlacakom"), {EventArgs.Empty})
                 Catch ex As Reflection.TargetInvocationException
-                    Console.WriteLine("Tlač: " & ex.InnerException.Message)
+                    Console.WriteLine("Tlač: " & ex.GetBaseException().ToString())
                 End Try
                 Application.DoEvents()
                 f.Close()

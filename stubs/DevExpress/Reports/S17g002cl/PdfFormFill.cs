@@ -44,6 +44,9 @@ namespace DevExpress.Pdf
         internal byte[] Filled(byte[] pdf)
         {
             if (appliedForm == null) return pdf;
+            // PDFsharp draws a field's text with a font it must be given (no Windows fonts here): the package's own
+            // fail-safe resolver, its embedded Segoe WP faces.
+            if (PdfSharp.Fonts.GlobalFontSettings.FontResolver == null) PdfSharp.Fonts.GlobalFontSettings.FontResolver = new PdfSharp.Snippets.Font.FailsafeFontResolver();
             using (var doc = PdfReader.Open(new MemoryStream(pdf), PdfDocumentOpenMode.Modify))
             {
                 if (doc.AcroForm == null) return pdf;

@@ -1,8 +1,8 @@
 // Stands in for the PDF document API's form-data import (DevExpress.Pdf.PdfDocumentProcessor.Import with
 // PdfFormDataFormat; 014 ExportToFDF merges an FDF file into a PDF template). The FDF file's field names and values
 // (/T and /V; a text string that starts with the byte order mark FE FF is UTF-16BE, as 041 FdfHelperPAM writes values)
-// are read and kept in FormData; writing them into the template's form fields needs a PDF editor that this machine's
-// packages do not give, so SaveDocument writes the template as loaded.
+// are read and kept in FormData, and SaveDocument writes them into the loaded template's form fields (as ApplyFormData's
+// values, S17g002cl/PdfFormFill.cs).
 using System.Collections.Generic;
 using System.IO;
 using System.Text;
@@ -31,6 +31,8 @@ namespace DevExpress.Pdf
                 foreach (Match m in Regex.Matches(text, "<field\\s+name=\"(?<t>[^\"]*)\"\\s*>\\s*<value>(?<v>[^<]*)</value>", RegexOptions.Singleline))
                     FormData[m.Groups["t"].Value] = System.Net.WebUtility.HtmlDecode(m.Groups["v"].Value);
             }
+            appliedForm = new PdfFormData();
+            foreach (var f in FormData) appliedForm.fields[f.Key] = new PdfFormFieldData(f.Key) { Value = f.Value };
         }
 
         static string Text(string s) => s.StartsWith("\u00FE\u00FF") ? Encoding.BigEndianUnicode.GetString(Encoding.GetEncoding("iso-8859-1").GetBytes(s.Substring(2))) : s;
