@@ -900,6 +900,11 @@ Namespace EcoSun.Win.Pam
             If tlacakform.AktualneParametre.oTlacakTree.Index = 2221 Then
               Dim tlac As New TlacakVykazyZP(tlacakform.pTlacakParametreSelneRix, tlacakform.AktualneParametre.oTlacakTree, lAplikaciaWin) With {.parentTlacakParam = tlacakform, .Uow = tlacakform.VlastnyUow, .oMemoryParametreRpt = New MemoryParametreRptSelneRix(lAplikaciaWin)}
               tlac.oTlacakTree.Index = lTlacakObjektSelneRix.oTlacakParametreSelneRix.Panel.defVolbaTlacak
+              ' As for row 2110 below: the row and its parameters set up as the window does when the row is picked (the
+              ' Slovak state the insurers are matched to, the CSV option, the batch character).
+              tlac.oTlacakTree.ParentIndex = tlac.oTlacakTree.Index
+              tlac.InicializujGroup()
+              tlac.PoShowGroup()
 
               tlac.oMemoryParametreRpt.otPrametreRPT.VypnutHlavicku = False
               Dim pom_TypTlace As eTypTlace = eTypTlace.VynutenyNajnix
