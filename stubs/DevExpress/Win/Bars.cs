@@ -715,6 +715,7 @@ namespace DevExpress.XtraBars
             foreach (var b in Bars.OrderByDescending(b => b.DockRow).ThenByDescending(b => b.DockCol))
             {
                 var host = b.StandaloneBarDockControl ?? (Control)GetDockControl(b.DockStyle) ?? form;
+                b.Strip?.Dispose(); // a strip put on the form itself (no dock control on its side) by an earlier build
                 var s = b.CreateStrip();
                 s.Dock = host is BarDockControl ? (b.DockStyle == BarDockStyle.Left || b.DockStyle == BarDockStyle.Right ? System.Windows.Forms.DockStyle.Left : System.Windows.Forms.DockStyle.Top) : (b.DockStyle == BarDockStyle.Bottom ? System.Windows.Forms.DockStyle.Bottom : System.Windows.Forms.DockStyle.Top);
                 if (b.IsStatusBar) s.Dock = System.Windows.Forms.DockStyle.Bottom;

@@ -457,6 +457,7 @@ namespace DevExpress.XtraLayout
                     if (ci.Control != null)
                     {
                         if (ci.Control.Parent == null) Controls.Add(ci.Control);
+                        if (!ci.Size.IsEmpty && ci.Control.Parent == this) ci.Control.Bounds = ItemBounds(ci);
                         ci.Control.Visible = vis && ci.ContentVisible;
                         var showText = vis && ci.TextVisible && !string.IsNullOrEmpty(ci.Text);
                         if (showText)
@@ -489,6 +490,23 @@ namespace DevExpress.XtraLayout
                     break;
             }
         }
+        /// <summary>The place of an item's control: its item's bounds in the root (the last column and row take the room the control has beyond the root's size), less the caption.</summary>
+        Rectangle ItemBounds(LayoutControlItem ci)
+        {
+            var r = ci.Bounds;
+            for (var g = ci.Parent; g != null && g != root; g = g.Parent) r.Offset(g.Location);
+            if (root.Width > 0 && r.Right >= root.Width) r.Width += Math.Max(0, ClientSize.Width - root.Width);
+            if (root.Height > 0 && r.Bottom >= root.Height) r.Height += Math.Max(0, ClientSize.Height - root.Height);
+            r.Inflate(-2, -2);
+            if (ci.TextVisible && !string.IsNullOrEmpty(ci.Text))
+            {
+                var t = new Size(ci.TextSize.Width > 0 ? ci.TextSize.Width : TextRenderer.MeasureText(ci.Text, Font).Width + 2, ci.TextSize.Height > 0 ? ci.TextSize.Height : Font.Height);
+                if (ci.TextLocation == Locations.Top) { r.Y += t.Height + ci.TextToControlDistance; r.Height -= t.Height + ci.TextToControlDistance; }
+                else if (ci.TextLocation != Locations.Right) { r.X += t.Width + ci.TextToControlDistance; r.Width -= t.Width + ci.TextToControlDistance; }
+            }
+            return new Rectangle(r.X, r.Y, Math.Max(0, r.Width), Math.Max(0, r.Height));
+        }
+        protected override void OnResize(EventArgs e) { base.OnResize(e); RequestLayout(); }
         void PlaceTabHeader(TabbedGroup tg, bool vis)
         {
             var rects = tg.TabPages.SelectMany(p => p.AllItems()).OfType<LayoutControlItem>().Where(i => i.Control != null).Select(i => i.Control.Bounds).ToList();
