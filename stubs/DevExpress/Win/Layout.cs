@@ -507,6 +507,8 @@ namespace DevExpress.XtraLayout
             return new Rectangle(r.X, r.Y, Math.Max(0, r.Width), Math.Max(0, r.Height));
         }
         protected override void OnResize(EventArgs e) { base.OnResize(e); RequestLayout(); }
+        // The plainest .resx give a form's layout control no bounds: one never sized fills its parent, as its designer docks it.
+        protected override void OnParentChanged(EventArgs e) { base.OnParentChanged(e); if (Parent != null && !(Parent is LayoutControl) && Dock == DockStyle.None && Width <= 1 && Height <= 1) Dock = DockStyle.Fill; }
         void PlaceTabHeader(TabbedGroup tg, bool vis)
         {
             var rects = tg.TabPages.SelectMany(p => p.AllItems()).OfType<LayoutControlItem>().Where(i => i.Control != null).Select(i => i.Control.Bounds).ToList();
