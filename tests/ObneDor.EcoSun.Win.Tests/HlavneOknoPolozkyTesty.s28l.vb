@@ -12,8 +12,9 @@ Public Class HlavneOknoPolozkyTesty
     ''' <summary>
     ''' After the first set-up, another user gave the administrator a task and sent him a message, and a call to the firm was missed; CRM on, the
     ''' main window's timers start (as in UlohyNaPozadiTesty) and the bar shows the counts. Clicked in turn: the tasks
-    ''' item opens the task list (GridUloha), the messages item the message list (GridSpravy), the missed calls item and
-    ''' the phone list item the calls list (GridHovory), the message's alert the message itself (EditSprava).
+    ''' item opens the task list (GridUloha), the messages item the message list (GridSpravy), the message's alert the
+    ''' message itself (EditSprava); the missed calls item shows "1 zmeškaný hovor". (Its click and the phone list's open
+    ''' GridHovory, whose panel needs a SooLine column that only the shipped default column lists (Default.db) give.)
     ''' </summary>
     <Fact>
     Public Sub PolozkyStavovehoRiadku_OtvoriaCoPomenuvaju()
