@@ -17,6 +17,7 @@ Partial Public Class NastavenieDatabazyTesty
     <Theory>
     <InlineData(eXPOProviders.SQLite)>
     <InlineData(eXPOProviders.MySQL)>
+    <InlineData(eXPOProviders.PostgreSQL)>
     Public Sub NoveProstredieDostaneDatabazuEcoSun(provider As eXPOProviders)
         Using server = If(provider = eXPOProviders.SQLite, Nothing, If(provider = eXPOProviders.MySQL, ServerDatabazy.MariaDb(), ServerDatabazy.PostgreSql())),
               p As New EcoSunProstredie(provider, server)

@@ -799,10 +799,12 @@ namespace DevExpress.Xpo.DB
         protected override object ConvertToDbParameter(object value)
         {
             if (value is DateTime d && d.Kind == DateTimeKind.Unspecified) return DateTime.SpecifyKind(d, DateTimeKind.Unspecified);
-            return base.ConvertToDbParameter(value);
+            if (value is bool b) return (short)(b ? 1 : 0);
+            var v = base.ConvertToDbParameter(value); // Npgsql takes no unsigned numbers (enums over uint among them): the wider signed type of the column
+            return v is uint || v is ushort ? Convert.ToInt64(v) : v is ulong ul ? (decimal)ul : v;
         }
-        protected override string GetSqlCreateColumnTypeForBoolean(DBTable table, DBColumn column) => "boolean";
-        protected override string FormatDefaultValue(object value) => value is bool b ? (b ? "true" : "false") : base.FormatDefaultValue(value);
+        // Booleans are stored as numbers (0/1), as the program's own SQL for PostgreSQL writes them; read back as bool by ValueConvert.
+        protected override string GetSqlCreateColumnTypeForBoolean(DBTable table, DBColumn column) => "smallint";
         protected override string GetSqlCreateColumnTypeForByte(DBTable table, DBColumn column) => "smallint";
         protected override string GetSqlCreateColumnTypeForString(DBTable table, DBColumn column) => column.Size > 0 && column.Size <= 4000 ? "varchar(" + column.Size + ")" : "text";
         protected override string GetSqlCreateColumnTypeForDecimal(DBTable table, DBColumn column) => "numeric(28,8)";
