@@ -371,6 +371,7 @@ namespace DevExpress.XtraBars
             ed.EditValueChanged += (s, e) => EditValue = ed.EditValue;
             editors.Add(ed);
             var host = new ToolStripControlHost(ed) { AutoSize = false, Width = ed.Width + 2 };
+            GC.SuppressFinalize(host); // Mono's host finalizer disposes its editor, which lays its strip out through X (gone at exit)
             host.Disposed += (s, e) => editors.Remove(ed);
             shownAs.Add(host);
             if (string.IsNullOrEmpty(Caption)) return host;
